@@ -4,7 +4,7 @@ Public Module Main
     Public N As UInt16, T As Integer, M As UInt16
 #End Region
 #Region "Module Main"
-    <STAThread()> Public Sub a()
+    <STAThread()> Public Sub Main()
         fa = ""
         cs = ""
         Dim s As Byte

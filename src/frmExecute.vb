@@ -4,7 +4,7 @@ Public Class frmExecute
 
     Private usID() As Integer
     Private k As UInt16, bAns As Byte
-    Private fc As New frmCommentShow
+    Private fc As New frmComment
     Private LabelCollection As New Collection
 
     '=============================
