@@ -12,18 +12,24 @@ Public Class frmComment
     End Sub
 
     Private Sub btnBold_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBold.Click
-
-
+        ToggleStyle(FontStyle.Bold)
     End Sub
 
     Private Sub btnUnderline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnderline.Click
-
-
+        ToggleStyle(FontStyle.Underline)
     End Sub
 
     Private Sub btnItalic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnItalic.Click
+        ToggleStyle(FontStyle.Italic)
+    End Sub
 
-
+    ''' <summary>
+    ''' Turns style on or off for the selected text; with nothing selected, for text typed next at
+    ''' the caret. A selection of mixed fonts takes the style of the box's font.
+    ''' </summary>
+    Private Sub ToggleStyle(ByVal style As FontStyle)
+        Dim f As Font = If(Me.rtbComment.SelectionFont, Me.rtbComment.Font)
+        Me.rtbComment.SelectionFont = New Font(f, f.Style Xor style)
     End Sub
 
     ''' <summary>
