@@ -1,11 +1,13 @@
+Imports System.IO
+
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class MenuTests
     <Fact>
-    Public Sub StartShowsTheMenuWithItsJobsOffUntilAFileIsChosen()
+    Public Sub StartShowsTheMenuWithItsJobsOffUntilAFileIsChosenAndやめるEndsIt()
         Dim shown As Boolean
-        Dim ui As New Ui()
-        ui.On(Of frmMenu)(
+        Dim user As New Ui()
+        user.On(Of frmMenu)(
             Sub(m)
                 Assert.Equal("只管解答", m.Text)
                 Assert.False(m.btnExecute.Enabled)
@@ -13,5 +15,36 @@ Public Class MenuTests
                 shown = True
             End Sub).Quit().Run(AddressOf Main.Main)
         Assert.True(shown)
+    End Sub
+
+    <Fact>
+    Public Sub CreateWritesTheBlankFileWhereTheDialogSays()
+        Dim file As String = Path.Combine(Path.GetDirectoryName(Ui.NewFile()), "new.mdb")
+        Dim user As New Ui()
+        user.On(Of frmMenu)(Sub(m) m.bntCreate.PerformClick()).File(file).On(Of frmMenu)(
+            Sub(m)
+                Assert.Equal("new.mdb", m.Text)
+                Assert.True(m.btnExecute.Enabled)
+                Assert.True(m.btnEdit.Enabled)
+            End Sub).Quit().Run(AddressOf Main.Main)
+        Assert.Equal(Global.QuizExecute.My.Resources.QList, IO.File.ReadAllBytes(file))
+    End Sub
+
+    <Fact>
+    Public Sub PickedFileIsTheOneThatTheEditorUsesAndTheTitleNames()
+        Dim file As String = Ui.NewFile()
+        Ui.AddQuestion(file, 1, "picked", 1)
+        Dim user As New Ui()
+        user.Pick(file).On(Of frmMenu)(
+            Sub(m)
+                Assert.Equal("q.mdb", m.Text)
+                Assert.True(m.btnExecute.Enabled)
+                m.btnEdit.PerformClick()
+            End Sub).On(Of frmEdit)(
+            Sub(e)
+                Assert.Contains("q.mdb", e.Text)
+                Assert.Equal("picked", e.ListView1.Items(0).SubItems(1).Text)
+                e.btnClose.PerformClick()
+            End Sub).On(Of frmMenu)(Sub(m) Assert.Equal("q.mdb", m.Text)).Quit().Run(AddressOf Main.Main)
     End Sub
 End Class

@@ -10,6 +10,7 @@ Friend Class Ui
     Private ReadOnly steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private failure As Exception
     Private pending As Boolean
+    Private ReadOnly running As New List(Of Form)
     Private deadline As Date
 
     Friend Function [On](Of T As Form)(ByVal act As Action(Of T)) As Ui
@@ -79,18 +80,22 @@ Friend Class Ui
             Return
         End If
         If pending OrElse steps.Count = 0 OrElse shown.Count = 0 Then Return
+        ' A form whose step is still running waits for that step, not for the next one.
         Dim top As Form = shown.Last()
-        If Not steps.Peek().Key(top) Then Return
+        If running.Contains(top) OrElse Not steps.Peek().Key(top) Then Return
         Dim act As Action(Of Form) = steps.Dequeue().Value
         pending = True
         ' Run outside the tick, so that the timer goes on inside the dialogs that the step opens.
         top.BeginInvoke(New MethodInvoker(
             Sub()
                 pending = False
+                running.Add(top)
                 Try
                     act(top)
                 Catch ex As Exception
                     If failure Is Nothing Then failure = ex
+                Finally
+                    running.Remove(top)
                 End Try
             End Sub))
     End Sub
@@ -107,6 +112,13 @@ Friend Class Ui
         IO.File.WriteAllBytes(file, Global.QuizExecute.My.Resources.QList)
         Return file
     End Function
+
+    ''' <summary>A question whose texts are made from head: STATEMENT head?, SELECT1 to 4 head1 to head4.</summary>
+    Friend Shared Sub AddQuestion(ByVal file As String, ByVal id As Integer, ByVal head As String, ByVal answer As Integer,
+                                  Optional ByVal miss As Integer = 0, Optional ByVal tries As Integer = 0, Optional ByVal comment As String = "{\rtf1 }")
+        Sql(file, "INSERT INTO T_QList (ID, HEAD, STATEMENT, SELECT1, SELECT2, SELECT3, SELECT4, ANSWER, MISS, TRY, COMMENT) " &
+            "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", id, head, head & "?", head & "1", head & "2", head & "3", head & "4", answer, miss, tries, comment)
+    End Sub
 
     ''' <summary>Runs sql on the question file; the rows that it returns, each as an array.</summary>
     Friend Shared Function Sql(ByVal file As String, ByVal text As String, ParamArray values() As Object) As List(Of Object())
