@@ -20,7 +20,7 @@ Public Class frmOption
         If txtTry.Text = "" OrElse txtMiss.Text = "" OrElse txtRate.Text = "" OrElse lblTotal.Text = "" Then
             Return False
         End If
-        If Not IsNumeric(txtTry.Text) OrElse Int32.Parse(txtTry.Text) > Int32.Parse(lblTotal.Text) OrElse Single.Parse(txtTry.Text) - Single.Parse(CType(UInt16.Parse(txtTry.Text), UInt32)) <> 0 Then
+        If Not IsNumeric(txtTry.Text) OrElse Single.Parse(txtTry.Text) > Int32.Parse(lblTotal.Text) OrElse Single.Parse(txtTry.Text) - Fix(Single.Parse(txtTry.Text)) <> 0 Then
             MessageBox.Show("出題数は 問題数以下の数を 整数で入力してください。", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtTry.Focus()
             Return False
@@ -30,7 +30,7 @@ Public Class frmOption
             txtRate.Focus()
             Return False
         End If
-        If Not IsNumeric(txtMiss.Text) OrElse Single.Parse(txtMiss.Text) - Single.Parse(Int32.Parse(txtMiss.Text)) <> 0 Then
+        If Not IsNumeric(txtMiss.Text) OrElse Single.Parse(txtMiss.Text) - Fix(Single.Parse(txtMiss.Text)) <> 0 Then
             MessageBox.Show("誤答数は整数で入力してください。", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtMiss.Focus()
             Return False
