@@ -26,12 +26,19 @@ Public Module Main
                 End Using
             End If
             If s = 2 Then
-                Using olcnnect As New OleDb.OleDbConnection(cs), _
-                olcmmand As New OleDb.OleDbCommand("SELECT COUNT(*) FROM T_QList", olcnnect)
-                    olcnnect.Open()
-                    N = UInt16.Parse(olcmmand.ExecuteScalar)
-                    olcnnect.Close()
-                End Using
+                Try
+                    Using olcnnect As New OleDb.OleDbConnection(cs), _
+                    olcmmand As New OleDb.OleDbCommand("SELECT COUNT(*) FROM T_QList", olcnnect)
+                        olcnnect.Open()
+                        N = UInt16.Parse(olcmmand.ExecuteScalar)
+                        olcnnect.Close()
+                    End Using
+                Catch ex As Exception
+                    ' The menu lets any file be chosen; one that is no question file goes back to it.
+                    MessageBox.Show(ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    s = 1
+                    Continue Do
+                End Try
                 If N = 0 Then
                     MessageBox.Show("出題できる問題がありません。" & vbCrLf & _
                                     "問題編集画面で問題を作成してから出直してください。", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

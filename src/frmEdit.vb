@@ -33,7 +33,13 @@ Public Class frmEdit
         Me.RadioButtonCollection.Add(Me.RadioButton3, "3", , 2)
         Me.RadioButtonCollection.Add(Me.RadioButton4, "4", , 3)
 
-        Me.DisplayList()
+        Try
+            Me.DisplayList()
+        Catch ex As Exception
+            ' A chosen file that is no question file closes the editor and goes back to the menu.
+            MessageBox.Show(ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.Close()
+        End Try
     End Sub
 
     '見出しとIDを一覧表示するサブ

@@ -36,8 +36,13 @@ Public Class frmOption
             Return False
         End If
         ' lblTotal.Text is a property passed ByRef, so the count is written back after the call
-        ' and raises lblTotal_TextChanged.
-        CountQ(lblTotal.Text)
+        ' and raises lblTotal_TextChanged. A file whose T_QList can't be counted fails the check.
+        Try
+            CountQ(lblTotal.Text)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        End Try
         Return True
     End Function
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click

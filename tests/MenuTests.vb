@@ -47,4 +47,20 @@ Public Class MenuTests
                 e.btnClose.PerformClick()
             End Sub).On(Of frmMenu)(Sub(m) Assert.Equal("q.mdb", m.Text)).Quit().Run(AddressOf Main.Main)
     End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNoQuestionFileSaysSoAndTheMenuStays()
+        Dim text As String = Path.Combine(Path.GetDirectoryName(Ui.NewFile()), "notes.txt")
+        IO.File.WriteAllText(text, "not a question file")
+        Dim other As String = Path.Combine(Path.GetDirectoryName(text), "other.mdb")
+        Ui.Sql(other, "CREATE TABLE T_QList (ID INTEGER, HEAD TEXT)")
+        Ui.Sql(other, "INSERT INTO T_QList VALUES (1, 'no counts')")
+        Dim failed As Action(Of String) = Sub(message) Assert.NotEqual("", message)
+        Dim user As New Ui()
+        user.Pick(text).On(Of frmMenu)(Sub(m) m.btnExecute.PerformClick()).Box(failed).On(Of frmMenu)(
+            Sub(m) m.btnEdit.PerformClick()).Box(failed).Pick(other).On(Of frmMenu)(
+            Sub(m) m.btnExecute.PerformClick()).Box(failed).On(Of frmOption)(
+            Sub(o) o.btnStart.PerformClick()).Box(failed).On(Of frmOption)(
+            Sub(o) o.btnEscape.PerformClick()).Quit().Run(AddressOf Main.Main)
+    End Sub
 End Class
