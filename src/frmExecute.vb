@@ -99,6 +99,8 @@ Public Class frmExecute
             End Using
         End Using
 
+        ' Rnd starts from the same seed at each start of the program unless it is seeded.
+        Randomize()
         Shuffle(usID, 3)
         NextQ()
     End Sub
@@ -193,8 +195,9 @@ Public Class frmExecute
     End Sub
 
     Private Sub btnEscape_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEscape.Click
-        ' Leaving counts the current question as missed.
-        WrongAnswer()
+        ' Leaving counts the current question as missed, unless its answer is already shown and
+        ' counted.
+        If btnDecide.Text = "決定" Then WrongAnswer()
         Me.Close()
     End Sub
 
