@@ -25,8 +25,8 @@ Partial Class frmMenu
         Me.btnExecute = New System.Windows.Forms.Button
         Me.btnEdit = New System.Windows.Forms.Button
         Me.btnFileSelect = New System.Windows.Forms.Button
-        Me.bntCreate = New System.Windows.Forms.Button
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnCreate = New System.Windows.Forms.Button
+        Me.btnQuit = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'btnExecute
@@ -56,31 +56,31 @@ Partial Class frmMenu
         Me.btnFileSelect.Text = "問題ファイル選択"
         Me.btnFileSelect.UseVisualStyleBackColor = True
         '
-        'bntCreate
+        'btnCreate
         '
-        Me.bntCreate.Location = New System.Drawing.Point(12, 99)
-        Me.bntCreate.Name = "bntCreate"
-        Me.bntCreate.Size = New System.Drawing.Size(133, 23)
-        Me.bntCreate.TabIndex = 3
-        Me.bntCreate.Text = "新規問題ファイル作成"
-        Me.bntCreate.UseVisualStyleBackColor = True
+        Me.btnCreate.Location = New System.Drawing.Point(12, 99)
+        Me.btnCreate.Name = "btnCreate"
+        Me.btnCreate.Size = New System.Drawing.Size(133, 23)
+        Me.btnCreate.TabIndex = 3
+        Me.btnCreate.Text = "新規問題ファイル作成"
+        Me.btnCreate.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btnQuit
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 128)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(133, 23)
-        Me.Button1.TabIndex = 4
-        Me.Button1.Text = "やめる"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnQuit.Location = New System.Drawing.Point(12, 128)
+        Me.btnQuit.Name = "btnQuit"
+        Me.btnQuit.Size = New System.Drawing.Size(133, 23)
+        Me.btnQuit.TabIndex = 4
+        Me.btnQuit.Text = "やめる"
+        Me.btnQuit.UseVisualStyleBackColor = True
         '
         'frmMenu
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(156, 161)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.bntCreate)
+        Me.Controls.Add(Me.btnQuit)
+        Me.Controls.Add(Me.btnCreate)
         Me.Controls.Add(Me.btnFileSelect)
         Me.Controls.Add(Me.btnEdit)
         Me.Controls.Add(Me.btnExecute)
@@ -95,6 +95,6 @@ Partial Class frmMenu
     Friend WithEvents btnExecute As System.Windows.Forms.Button
     Friend WithEvents btnEdit As System.Windows.Forms.Button
     Friend WithEvents btnFileSelect As System.Windows.Forms.Button
-    Friend WithEvents bntCreate As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnCreate As System.Windows.Forms.Button
+    Friend WithEvents btnQuit As System.Windows.Forms.Button
 End Class

@@ -49,7 +49,7 @@ Public Class frmMenu
 
     End Sub
 
-    Private Sub btnCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntCreate.Click
+    Private Sub btnCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreate.Click
 
         Using sfd As SaveFileDialog = New SaveFileDialog()
             '上書き確認のダイアログを表示する
@@ -83,7 +83,7 @@ FILECREATE:
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

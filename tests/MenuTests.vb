@@ -21,7 +21,7 @@ Public Class MenuTests
     Public Sub CreateWritesTheBlankFileWhereTheDialogSays()
         Dim file As String = Path.Combine(Path.GetDirectoryName(Ui.NewFile()), "new.mdb")
         Dim user As New Ui()
-        user.On(Of frmMenu)(Sub(m) m.bntCreate.PerformClick()).File(file).On(Of frmMenu)(
+        user.On(Of frmMenu)(Sub(m) m.btnCreate.PerformClick()).File(file).On(Of frmMenu)(
             Sub(m)
                 Assert.Equal("new.mdb", m.Text)
                 Assert.True(m.btnExecute.Enabled)

@@ -49,7 +49,7 @@ Friend Class Ui
 
     ''' <summary>やめる on the menu.</summary>
     Friend Function Quit() As Ui
-        Return [On](Of frmMenu)(Sub(m) m.Button1.PerformClick())
+        Return [On](Of frmMenu)(Sub(m) m.btnQuit.PerformClick())
     End Function
 
     ''' <summary>Runs start (the program's loop or a dialog) until it returns; fails if a step failed or never ran.</summary>
