@@ -27,11 +27,11 @@ Public Module Main
             End If
             If s = 2 Then
                 Try
-                    Using olcnnect As New OleDb.OleDbConnection(cs), _
-                    olcmmand As New OleDb.OleDbCommand("SELECT COUNT(*) FROM T_QList", olcnnect)
-                        olcnnect.Open()
-                        N = UInt16.Parse(olcmmand.ExecuteScalar)
-                        olcnnect.Close()
+                    Using con As New OleDb.OleDbConnection(cs), _
+                    com As New OleDb.OleDbCommand("SELECT COUNT(*) FROM T_QList", con)
+                        con.Open()
+                        N = UInt16.Parse(com.ExecuteScalar)
+                        con.Close()
                     End Using
                 Catch ex As Exception
                     ' The menu lets any file be chosen; one that is no question file goes back to it.

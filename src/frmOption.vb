@@ -5,15 +5,15 @@ Public Class frmOption
         ' OLE DB binds ? parameters by position, so the two AddWithValue calls must stay in this
         ' order. A rate of 20 becomes 0.2, so a row with TRY 10 needs MISS >= 8. A rate of 100
         ' reduces the second test to MISS >= 0.
-        Using olcnnect As New OleDbConnection(cs), _
-            olcmmand As New OleDbCommand("SELECT COUNT(*) FROM T_QList WHERE MISS >= ?" & _
-                                        " AND MISS >= TRY - TRY * ?", olcnnect)
-            olcmmand.Parameters.AddWithValue("?", Int32.Parse(txtMiss.Text))
-            olcmmand.Parameters.AddWithValue("?", Single.Parse(txtRate.Text) / 100)
-            olcnnect.Open()
+        Using con As New OleDbConnection(cs), _
+            com As New OleDbCommand("SELECT COUNT(*) FROM T_QList WHERE MISS >= ?" & _
+                                        " AND MISS >= TRY - TRY * ?", con)
+            com.Parameters.AddWithValue("?", Int32.Parse(txtMiss.Text))
+            com.Parameters.AddWithValue("?", Single.Parse(txtRate.Text) / 100)
+            con.Open()
             ' A count above 65535 does not fit UInt16 and throws.
-            sNum = UInt16.Parse(olcmmand.ExecuteScalar).ToString
-            olcnnect.Close()
+            sNum = UInt16.Parse(com.ExecuteScalar).ToString
+            con.Close()
         End Using
     End Sub
     Private Function ErrorCheck()
