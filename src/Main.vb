@@ -30,7 +30,7 @@ Public Module Main
                     Using con As New OleDb.OleDbConnection(cs), _
                     com As New OleDb.OleDbCommand("SELECT COUNT(*) FROM T_QList", con)
                         con.Open()
-                        N = UInt16.Parse(com.ExecuteScalar)
+                        N = CUShort(com.ExecuteScalar)
                         con.Close()
                     End Using
                 Catch ex As Exception

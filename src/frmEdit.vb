@@ -79,7 +79,7 @@ Public Class frmEdit
         For i As Integer = 1 To 4
             Dim rb As RadioButton = DirectCast(Me.RadioButtonCollection(i), RadioButton)
             If rb.Checked Then
-                Return Byte.Parse(CStr(i))
+                Return CByte(i)
             End If
         Next
         MessageBox.Show("正解の選択肢を選んでください。", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -131,7 +131,7 @@ Public Class frmEdit
 
                     ' On an empty table MAX(ID) is NULL, so the first question gets the literal ID
                     ' 1.
-                    If UShort.Parse(CStr(objCountCommand.ExecuteScalar())) = 0 Then
+                    If CUShort(objCountCommand.ExecuteScalar()) = 0 Then
                         'ゼロの場合はIDに1を入れる
                         objCommand.CommandText = "INSERT INTO T_Qlist(ID, HEAD, STATEMENT, SELECT1, SELECT2, " & _
                             "SELECT3, SELECT4, ANSWER, MISS, TRY, COMMENT) VALUES(1, '" & _
@@ -241,9 +241,9 @@ Public Class frmEdit
                 Next
 
                 ' ANSWER is expected to be 1 to 4, because it indexes RadioButtonCollection.
-                Dim an As Byte = Byte.Parse(CStr(objReader.GetInt32(7)))
+                Dim an As Byte = CByte(objReader.GetInt32(7))
                 ' COMMENT holds RTF text, which is loaded into the shared explanation editor.
-                fc.rtbComment.Rtf = objReader.GetString(8).ToString
+                fc.rtbComment.Rtf = objReader.GetString(8)
                 objReader.Close()       'データーベース閉じる
                 objConnection.Close()
 

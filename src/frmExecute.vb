@@ -57,7 +57,7 @@ Public Class frmExecute
                         tmp.Text = dr.GetString(i)
                     Next i
                     ' Any value other than 1 to 3 is treated as choice 4 when marking a miss.
-                    bAns = Byte.Parse(dr.GetInt32(7))
+                    bAns = CByte(dr.GetInt32(7))
 
                     ' The explanation is loaded before answering. Its plain text decides later
                     ' whether the 解説 button is enabled.
@@ -91,7 +91,7 @@ Public Class frmExecute
                 ' Exactly N rows are read, so the query must match at least N questions.
                 For i As UInt16 = 0 To N - 1
                     dr.Read()
-                    usID(i) = UInt16.Parse(dr.GetInt32(0))
+                    usID(i) = CUShort(dr.GetInt32(0))
                 Next
                 dr.Close()
 

@@ -12,7 +12,7 @@ Public Class frmOption
             com.Parameters.AddWithValue("?", Single.Parse(txtRate.Text) / 100)
             con.Open()
             ' A count above 65535 does not fit UInt16 and throws.
-            sNum = UInt16.Parse(com.ExecuteScalar).ToString
+            sNum = CUShort(com.ExecuteScalar).ToString
             con.Close()
         End Using
     End Sub
